@@ -79,7 +79,7 @@ Public Class BAse85
 
     End Function
 
-    Private Sub Class_Initialize()
+    Public Sub New()
 
         bolHeader = True
         bolPreserve = True

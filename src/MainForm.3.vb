@@ -429,6 +429,50 @@ Partial Public Class MainForm
             Exit Sub
         End If
     End Sub
+
+    ''' <summary>
+    ''' Writes the macro of one article into MacroFile, from the template of its product family:
+    ''' the longest string resource whose name, with "X" or "x" for any one character, fits the
+    ''' start of the product code written with "_" for "-", "/" and spaces. An article whose
+    ''' product code no template fits gets no file.
+    ''' </summary>
+    Private Sub CreateMacro(ArticleNumber As String, MacroFile As String)
+        Dim Data() As DataRow = DataBase.Tables.Item("Table_Article").Select("ArticleNumber = '" + ArticleNumber.Replace("'", "''") + "'")
+        If Data.Count < 1 Then Exit Sub
+        Dim ProductCode As String = Data(0).Item("ProductCode").ToString
+        Dim Code As String = ProductCode.Replace("-", "_").Replace("/", "_").Replace(" ", "_")
+
+        'Find the template of the product family
+        Dim TemplateName As String = ""
+        Dim MacroContent As String = Nothing
+        For Each Template As DictionaryEntry In My.Resources.ResourceManager.GetResourceSet(Globalization.CultureInfo.InvariantCulture, True, True)
+            Dim Name As String = Template.Key.ToString
+            If TypeOf Template.Value Is String And Name.Length > TemplateName.Length Then
+                If Code Like Name.Replace("X", "?").Replace("x", "?") + "*" Then
+                    TemplateName = Name
+                    MacroContent = Template.Value
+                End If
+            End If
+        Next
+        If MacroContent Is Nothing Then Exit Sub
+
+        'PR01 without connectors: drop the connector lines of the template
+        If ProductCode.StartsWith("PR01") And checkForNonConnector(ProductCode) Then
+            MacroContent = RemoveLine(MacroContent, 3, 4)
+        End If
+
+        'PR02: the last four fields tell which sensors are fitted (torque, force, pusher, encoder)
+        If ProductCode.StartsWith("PR02") Then
+            Dim Fields() As String = ProductCode.Split("-")
+            Dim n As Integer = Fields.Count
+            MacroContent = HandlePR02Sensors_MacroText(MacroContent, CheckForCode0(Fields(n - 4)), CheckForCode0(Fields(n - 3)), CheckForCode0(Fields(n - 2)), CheckForCode0(Fields(n - 1)))
+        End If
+
+        MacroContent = MacroContent.Replace("#ARTICLENUMBER#", ArticleNumber).Replace("#PRODUCTCODE#", ProductCode)
+
+        My.Computer.FileSystem.CreateDirectory(Path.GetDirectoryName(MacroFile))
+        My.Computer.FileSystem.WriteAllText(MacroFile, MacroContent, False, System.Text.Encoding.UTF8)
+    End Sub
 #End Region
 
 #Region "Import"

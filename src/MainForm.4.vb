@@ -147,6 +147,18 @@ out:
         Button2.PerformClick()
     End Sub
 
+    Private Sub CreateArticleDataToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateArticleDataToolStripMenuItem.Click, ToolStripButton_CreateArticleData.Click
+        Button_CreateArticleData.PerformClick()
+    End Sub
+
+    Private Sub CreateMacroDataToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateMacroDataToolStripMenuItem.Click, ToolStripButton_CreateMacroData.Click
+        Button_CreateMacro.PerformClick()
+    End Sub
+
+    Private Sub ClearSelectionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearSelectionToolStripMenuItem.Click, ToolStripButton_ClearSelection.Click
+        Button1.PerformClick()
+    End Sub
+
     Private Sub ToolStripButton_Help_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Help.Click
         HelpToolStripMenuItem1.PerformClick()
     End Sub
