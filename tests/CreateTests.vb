@@ -33,12 +33,12 @@ Public Class CreateTests
         Using f As MainForm = Start()
             Dim dir As String = NewFolder()
             f.Label_PathMacro.Text = dir
-            Type(f, "0150-1194", "0150-1241", "0150-1305", "0150-1872")
+            Type(f, "0150-1194", "0150-1241", "0150-1305", "0150-1872", "0150-2010", "0150-3447")
             Dim shown As List(Of String) = Answer(Reply(DialogResult.OK))
             f.CreateMacroDataToolStripMenuItem.PerformClick()
             Assert.Equal("Done: The files have been created.", Assert.Single(shown))
             Dim stators As String = Path.Combine(dir, "ZenleTo", "Stators")
-            Assert.Equal({Path.Combine("ZenleTo", "Cables", "K15_W_05.ema"), Path.Combine("ZenleTo", "Stators", "PR01_84x80_48x240F_C_100.ema"),
+            Assert.Equal({Path.Combine("ZenleTo", "Cables", "K15_W_05.ema"), Path.Combine("ZenleTo", "Power", "T01_72_420_1Ph.ema"), Path.Combine("ZenleTo", "Sensors", "FM01_Sensor_SC.ema"), Path.Combine("ZenleTo", "Stators", "PR01_84x80_48x240F_C_100.ema"),
                           Path.Combine("ZenleTo", "Stators", "PR01_84x80_C_48x240F_C_100.ema"), Path.Combine("ZenleTo", "Stators", "PR02_52x60_R_37x120F_HP_C_100_1_0_1_0.ema")}, Macros(dir))
 
             Dim withConnectors As String = File.ReadAllText(Path.Combine(stators, "PR01_84x80_C_48x240F_C_100.ema"))
@@ -58,6 +58,8 @@ Public Class CreateTests
             Assert.DoesNotContain("#", sensors)
 
             Assert.Contains("<macro name=""KXX_W_xx"" partnr=""ZenleTo.0150-1872"" typenr=""K15-W-05"">", File.ReadAllText(Path.Combine(dir, "ZenleTo", "Cables", "K15_W_05.ema")))
+            Assert.Contains("<macro name=""T01_72_420_1Ph""", File.ReadAllText(Path.Combine(dir, "ZenleTo", "Power", "T01_72_420_1Ph.ema")))
+            Assert.Contains("<macro name=""FM01_Sensor""", File.ReadAllText(Path.Combine(dir, "ZenleTo", "Sensors", "FM01_Sensor_SC.ema")))
         End Using
     End Sub
 

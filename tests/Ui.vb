@@ -9,6 +9,9 @@ Imports System.Threading
 ''' </summary>
 Friend Module Ui
 
+    ''' <summary>The timer answering dialogs; a new start or a new answer ends the one before.</summary>
+    Private answering As System.Windows.Forms.Timer
+
     Function NewFolder() As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(dir)
@@ -24,6 +27,7 @@ Friend Module Ui
 
     ''' <summary>Starts the program again in the current folder, on a system of neither language.</summary>
     Function Restart() As MainForm
+        answering?.Stop()
         Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
         Thread.CurrentThread.CurrentUICulture = CultureInfo.InvariantCulture
         Dim f As New MainForm()
@@ -42,7 +46,9 @@ Friend Module Ui
         Dim pending As New Queue(Of Action(Of Form))(answers)
         Dim answered As New HashSet(Of Form)
         Dim opening As Form = Nothing
+        answering?.Stop()
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        answering = timer
         AddHandler timer.Tick,
             Sub()
                 Dim dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(d) d.Modal AndAlso Not answered.Contains(d))
