@@ -38,26 +38,20 @@ Friend Module Ui
     ''' <summary>
     ''' Answers the modal dialogs that the next steps open, in turn, one answer each. The list
     ''' returned collects what each dialog showed: its caption and, for a message box, its text.
-    ''' A dialog is answered a tick after it opens, once it waits for its answer, and counts as
-    ''' answered until it hides: the folder dialog shows the same form again.
+    ''' A dialog counts as answered until it hides: the folder dialog shows the same form again.
     ''' </summary>
     Function Answer(ParamArray answers() As Action(Of Form)) As List(Of String)
         Dim shown As New List(Of String)
         Dim pending As New Queue(Of Action(Of Form))(answers)
         Dim answered As New HashSet(Of Form)
-        Dim opening As Form = Nothing
         answering?.Stop()
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
         answering = timer
         AddHandler timer.Tick,
             Sub()
                 Dim dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(d) d.Modal AndAlso Not answered.Contains(d))
-                If dialog Is Nothing Or dialog IsNot opening Then
-                    opening = dialog
-                    Return
-                End If
+                If dialog Is Nothing Then Return
                 answered.Add(dialog)
-                opening = Nothing
                 AddHandler dialog.VisibleChanged, Sub() answered.Remove(dialog)
                 Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                 shown.Add(dialog.Text & If(text Is Nothing, "", ": " & CStr(text.GetValue(dialog))))
@@ -69,9 +63,7 @@ Friend Module Ui
     End Function
 
     Function Reply(result As DialogResult) As Action(Of Form)
-        Return Sub(d)
-                   d.DialogResult = result
-               End Sub
+        Return Sub(d) d.DialogResult = result
     End Function
 
     Sub Raise(f As MainForm, handler As String, sender As Object, e As EventArgs)
