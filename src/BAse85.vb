@@ -36,7 +36,8 @@ Public Class BAse85
     End Function
 
     ''' <summary>
-    ''' The returned array has one element per input character; positions not written stay 0.
+    ''' The returned array has one element per input character, more where "z" groups need them;
+    ''' positions not written stay 0.
     ''' </summary>
     Public Function Decode(ByVal strIn As String) As Byte()
         Dim i As Double
@@ -117,7 +118,7 @@ Public Class BAse85
                 Case 126
 
                     If Asc(Mid(strIn, i + 2, 1)) = 62 Then
-                        i = i + 2
+                        i = i + 1
                     Else
                         i = i + 1
                     End If
@@ -271,6 +272,7 @@ done:
 
     Private Sub putbyte(ByVal bIn As Byte)
 
+        If dblBufferPos > UBound(bBuffer) Then ReDim Preserve bBuffer(dblBufferPos)
         bBuffer(dblBufferPos) = bIn
         dblBufferPos = dblBufferPos + 1
 

@@ -9,7 +9,8 @@ Partial Public Class MainForm
     Private LocRM = New System.Resources.ResourceManager("EPlan_DATAImport.EPLan_DATAImport", _
                   GetType(MainForm).Assembly)
 
-    Private PAssWord As String = "zenleto123"
+    ' PBKDF2 (HMAC-SHA1, salt "EPLAN_DATAImport", 100000 rounds, 32 bytes) of the maintainer password.
+    Private PAssWord As String = "EF-09-0D-CB-83-34-BA-C8-43-B2-A1-FB-51-CA-4D-D7-6E-28-A0-0C-11-7F-0B-BE-64-15-B7-27-F8-BF-63-0F"
     Private TimeValue As Long = 0
     Private Language As String = "default"
     Private ChangedTime As Long = 0
@@ -60,19 +61,20 @@ Partial Public Class MainForm
         ToolStripStatusLabel1.Visible = False
         ToolStripProgressBar1.Visible = False
 
-        ' For "default", this is the OS culture, so any German system gets the German help.
+        ' For "default", this is the OS culture, so any German system gets the German help. The file
+        ' goes to the user's temp folder, which is writable where the program's folder may not be.
         If Thread.CurrentThread.CurrentCulture.TwoLetterISOLanguageName.ToString = "de" Then
             'Help_de.chm
-            Dim helpFile As FileStream = File.Create(AppDomain.CurrentDomain.BaseDirectory + "Help_de.chm")
+            Dim helpFile As FileStream = File.Create(Path.GetTempPath() + "Help_de.chm")
             helpFile.Write(My.Resources.Help_de, 0, My.Resources.Help_de.Length)
-            HelpProvider1.HelpNamespace = AppDomain.CurrentDomain.BaseDirectory + "Help_de.chm"
+            HelpProvider1.HelpNamespace = Path.GetTempPath() + "Help_de.chm"
 
             helpFile.Close()
         Else
             'Help_en.chm
-            Dim helpFile As FileStream = File.Create(AppDomain.CurrentDomain.BaseDirectory + "Help_en.chm")
+            Dim helpFile As FileStream = File.Create(Path.GetTempPath() + "Help_en.chm")
             helpFile.Write(My.Resources.Help_en, 0, My.Resources.Help_en.Length)
-            HelpProvider1.HelpNamespace = AppDomain.CurrentDomain.BaseDirectory + "Help_en.chm"
+            HelpProvider1.HelpNamespace = Path.GetTempPath() + "Help_en.chm"
 
             helpFile.Close()
 
@@ -136,7 +138,7 @@ Partial Public Class MainForm
             If resultOk = DialogResult.OK Then
 
                 ' A wrong password hides the menu again; cancelling leaves it as it was.
-                If dlg.Password.Text = PAssWord Then
+                If BitConverter.ToString(New Security.Cryptography.Rfc2898DeriveBytes(dlg.Password.Text, System.Text.Encoding.UTF8.GetBytes("EPLAN_DATAImport"), 100000).GetBytes(32)) = PAssWord Then
                     ImportDataToolStripMenuItem.Visible = True
                 Else
                     ImportDataToolStripMenuItem.Visible = False

@@ -122,14 +122,14 @@ Partial Public Class MainForm
         Dim Data() As DataRow = DataBase.Tables.Item("Table_Article").Select(Query)
         ToolStripProgressBar1.Maximum = Data.Count + 1
 
+        'Write XML Head and Metadata
+        File.WriteLine("<?xml version=""1.0"" encoding=""utf-8"" ?>")
+        ' The count attribute equals the number of selected rows, which is the number of part
+        ' elements written below.
+        File.WriteLine("<partsmanagement count = """ + Data.Count.ToString + """ length-unit=""mm"" type=""EPLAN.PartsManagement"" build=""123"" database=""C:\Users\Public\EPLAN\Data\Artikel\ZenleTo\ZenleTo.mdb"">")
+
         'If data is generated from Database (Matching result from query)
         If Data.Count >= 1 Then
-
-            'Write XML Head and Metadata
-            File.WriteLine("<?xml version=""1.0"" encoding=""utf-8"" ?>")
-            ' The count attribute equals the number of selected rows, which is the number of part
-            ' elements written below.
-            File.WriteLine("<partsmanagement count = """ + Data.Count.ToString + """ length-unit=""mm"" type=""EPLAN.PartsManagement"" build=""123"" database=""C:\Users\Public\EPLAN\Data\Artikel\ZenleTo\ZenleTo.mdb"">")
 
             'for each article do
             For i = 0 To Data.Count - 1
@@ -364,7 +364,6 @@ Partial Public Class MainForm
 
     Private Sub HelpToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles HelpToolStripMenuItem1.Click
         Help.ShowHelp(Me, HelpProvider1.HelpNamespace, HelpNavigator.Topic)
-        Help.ShowHelp(Me, HelpProvider1.HelpNamespace, HelpNavigator.Topic)
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
@@ -477,12 +476,13 @@ Partial Public Class MainForm
 
 #Region "Import"
     ''' <summary>
-    ''' Clears Table_Article before reading, so afterwards the table holds only the new CSV
-    ''' contents. The compressed file is then rewritten from it.
+    ''' Reads the CSV from the user's Documents, then clears Table_Article before its rows are
+    ''' added, so afterwards the table holds only the new CSV contents. The compressed file is then
+    ''' rewritten from it, on the user's Desktop.
     ''' </summary>
     Private Sub ImportDataToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImportDataToolStripMenuItem.Click
+        Dim RAW As String = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Visual Studio 2022\EPLAN_DATAImport\EPLAN_DATAImport\Source_Macros\Data.csv")
         DataBase.Tables.Item("Table_Article").Clear()
-        Dim RAW As String = My.Computer.FileSystem.ReadAllText("C:\Users\developer\Documents\Visual Studio 2022\EPLAN_DATAImport\EPLAN_DATAImport\Source_Macros\Data.csv")
         ' Splits on LF; a trailing CR on each line is cut below, so files with either LF or CRLF
         ' line ends load the same way.
         Dim RAW_Lines() As String = RAW.Split(vbLf)
@@ -561,7 +561,7 @@ Partial Public Class MainForm
             ToolStripProgressBar1.Value += 1
         Next
 
-        Dim stream As New FileStream("C:\Users\developer\Desktop\MacroData.md", FileMode.Create, FileAccess.Write)
+        Dim stream As New FileStream(My.Computer.FileSystem.SpecialDirectories.Desktop & "\MacroData.md", FileMode.Create, FileAccess.Write)
         Dim zipStream As New DeflateStream(stream, CompressionMode.Compress, False)
 
         ' WriteXml without a mode writes rows only, with no schema. The output is raw deflate with

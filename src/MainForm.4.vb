@@ -400,14 +400,15 @@ out:
         TextToTreat = TextToTreat.Replace(Chr(10), "")
 
         Try
-            ' Only the "0150-" prefix is parsed here. StartLiteral and StartNumber stay empty for
-            ' the other prefixes.
-            If TextToTreat.Contains("0150-") Then
-                If TextToTreat.IndexOf("0150-") <> 0 Then
-                    TextToTreat = TextToTreat.Substring(TextToTreat.IndexOf("0150-"), TextToTreat.Length - TextToTreat.IndexOf("0150-"))
+            ' The first of the prefixes "0150-", "0160-" and "0250-" that the text holds is parsed.
+            Dim Prefix As String = If(TextToTreat.Contains("0150-"), "0150-", If(TextToTreat.Contains("0160-"), "0160-", "0250-"))
+            If TextToTreat.Contains(Prefix) Then
+                If TextToTreat.IndexOf(Prefix) <> 0 Then
+                    TextToTreat = TextToTreat.Substring(TextToTreat.IndexOf(Prefix), TextToTreat.Length - TextToTreat.IndexOf(Prefix))
                 End If
 
-                StartLiteral = "0150"
+                StartLiteral = Prefix.Remove(4)
+                EndNr = TextToTreat.Length
                 ' The scan starts at index 6 and skips index 5, so the first digit after "0150-"
                 ' is never tested. Example: "0150-3527 x" stops at the space (index 9), giving
                 ' StartNumber "3527" and the result "0150-3527".
@@ -451,7 +452,7 @@ out:
 
         For Each Line In DataLines
             If Line.IndexOf("0150-") <> 0 And Line.Contains("0150-") Then
-                Line = Line.Substring(Line.IndexOf("0150-"), Line.Length - Line.IndexOf("0150-") - 1)
+                Line = Line.Substring(Line.IndexOf("0150-"), Line.Length - Line.IndexOf("0150-"))
             End If
 
             If Line.Contains("0150-") Then

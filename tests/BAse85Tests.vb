@@ -19,4 +19,11 @@ Public Class BAse85Tests
         Assert.Equal(data, codec.Decode(String.Join(vbCrLf, lines)).Take(data.Length).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub DecodesRunsOfZeroGroupsAndKeepsTheTextAfterTheFrame()
+        Dim codec As New BAse85()
+        Assert.Equal(New Byte(7) {}, codec.Decode("<~zz~>"))
+        Assert.Equal({77, 97, 110, 32, 97, 98}, codec.Decode("<~9jqo^~>ab").Take(6).Select(Function(b) CInt(b)))
+    End Sub
+
 End Class

@@ -100,6 +100,18 @@ Public Class CreateTests
     End Sub
 
     <Fact>
+    Public Sub ArticleDataForNoKnownArticleIsAnEmptyPartsList()
+        Using f As MainForm = Start()
+            Dim dir As String = NewFolder()
+            f.Label_PathArticles.Text = dir
+            f.TextBox_ArticleNumber.Text = "0150-9999"
+            Answer(Reply(DialogResult.OK))
+            f.Button_CreateArticleData.PerformClick()
+            Assert.Empty(Parts(dir))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ArticleDataNeedsAnExistingFolder()
         Using f As MainForm = Start()
             f.Label_PathArticles.Text = Path.Combine(NewFolder(), "missing")

@@ -11,6 +11,18 @@ Public Class SelectionTests
     End Sub
 
     <Fact>
+    Public Sub NumbersAfterAWordAndOtherPrefixesAreFound()
+        Using f As MainForm = Start()
+            Dim row As DataRow = f.DataBase.Tables("Table_Article").NewRow()
+            row("ArticleNumber") = "0250-0042"
+            row("ProductCode") = "ACC-42"
+            f.DataBase.Tables("Table_Article").Rows.Add(row)
+            Type(f, "Motor 0150-1241", "0250-0042")
+            Assert.Equal("0150-1241;" & vbCrLf & "0250-0042;" & vbCrLf, f.TextBox_ArticleNumber.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnScFixtureShowsItsParts()
         Using f As MainForm = Start()
             Type(f, "0150-3527")

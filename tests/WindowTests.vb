@@ -3,7 +3,7 @@ Imports System.Reflection
 ''' <summary>Start, language, help, About and exit (jobs 1, 2, 10, 11 and 14).</summary>
 Public Class WindowTests
 
-    Private Shared ReadOnly Beside As String = AppDomain.CurrentDomain.BaseDirectory
+    Private Shared ReadOnly HelpFolder As String = Path.GetTempPath()
 
     <Fact>
     Public Sub StartShowsTheCatalogueAndWritesTheIniAndTheHelpFile()
@@ -13,7 +13,7 @@ Public Class WindowTests
             Assert.Contains("0150-1194", Grid(f))
             Assert.True(f.AutoDetectToolStripMenuItem.Checked)
             Assert.False(f.ImportDataToolStripMenuItem.Available)
-            Assert.Equal(My.Resources.Help_en, File.ReadAllBytes(Beside & "Help_en.chm"))
+            Assert.Equal(My.Resources.Help_en, File.ReadAllBytes(HelpFolder & "Help_en.chm"))
         End Using
     End Sub
 
@@ -51,8 +51,8 @@ Public Class WindowTests
         Using f As MainForm = Start("de;")
             f.HelpToolStripMenuItem1.PerformClick()
             f.ToolStripButton_Help.PerformClick()
-            Assert.Equal(Beside & "Help_de.chm", f.HelpProvider1.HelpNamespace)
-            Assert.Equal(My.Resources.Help_de, File.ReadAllBytes(Beside & "Help_de.chm"))
+            Assert.Equal(HelpFolder & "Help_de.chm", f.HelpProvider1.HelpNamespace)
+            Assert.Equal(My.Resources.Help_de, File.ReadAllBytes(HelpFolder & "Help_de.chm"))
         End Using
     End Sub
 
