@@ -3,12 +3,12 @@ Option Explicit
 ''' ASCII85 codec: each 4 bytes become 5 characters from "!" (33) upward, an all-zero group becomes
 ''' "z", and the text may be framed by "&lt;~" and "~&gt;".
 ''' </summary>
-Public Class BAse85
+Public Class Base85
     Public bolHeader As Boolean
     Public bolPreserve As Boolean
     Private intCount As Integer
     Private intWidth As Integer
-    Private intPossition As Integer
+    Private intPosition As Integer
     Private dblCurValue As Double
     Private strBuffer As String
     Private bBuffer() As Byte
@@ -21,12 +21,12 @@ Public Class BAse85
         strBuffer = Nothing
         dblCurValue = 0
         intCount = 0
-        intPossition = 0
+        intPosition = 0
 
         If bolHeader = True Then init85()
 
         For i = 0 To UBound(bArray)
-            put85(Val(bArray(i)))
+            put85(bArray(i))
         Next i
 
         cleanup85()
@@ -61,14 +61,14 @@ Public Class BAse85
                             ' steps past it.
                             i = decode85(strIn, i + 2, dblPos)
                         Else
-                            If bolPreserve Then putbyte((intTemp))
+                            If bolPreserve Then putbyte(intTemp)
                         End If
 
                     Else
-                        If bolPreserve Then putbyte((intTemp))
+                        If bolPreserve Then putbyte(intTemp)
                     End If
                 Else
-                    If bolPreserve Then putbyte((intTemp))
+                    If bolPreserve Then putbyte(intTemp)
                 End If
 
             Next i
@@ -87,7 +87,7 @@ Public Class BAse85
         intCount = 0
         intWidth = 72
         strBuffer = Nothing
-        intPossition = 0
+        intPosition = 0
         dblCurValue = 0
         dblBufferPos = 0
 
@@ -110,8 +110,6 @@ Public Class BAse85
                         putbyte(0)
                         putbyte(0)
                         putbyte(0)
-                    Else
-
                     End If
 
                     GoTo conti
@@ -129,7 +127,7 @@ Public Class BAse85
                         intCount = intCount - 1
 
                         dblCurValue = dblCurValue + (85 ^ (4 - intCount))
-                        wput(dblCurValue, (intCount))
+                        wput(dblCurValue, intCount)
                     End If
 
                     GoTo done
@@ -146,7 +144,7 @@ Public Class BAse85
             intCount = intCount + 1
 
             If intCount = 5 Then
-                wput(dblCurValue, (4))
+                wput(dblCurValue, 4)
                 intCount = 0
                 dblCurValue = 0
             End If
@@ -201,9 +199,9 @@ done:
         For i = intCount To 0 Step -1
             j = j - 1
             putchar(Chr(d(j) + 33))
-            intPossition = intPossition + 1
-            If intPossition >= intWidth Then
-                intPossition = 0
+            intPosition = intPosition + 1
+            If intPosition >= intWidth Then
+                intPosition = 0
                 putchar(vbCrLf)
             End If
         Next
@@ -232,10 +230,10 @@ done:
 
                 If dblCurValue = 0 Then
                     putchar("z")
-                    intPossition = intPossition + 1
+                    intPosition = intPosition + 1
 
-                    If intPossition >= intWidth Then
-                        intPossition = 0
+                    If intPosition >= intWidth Then
+                        intPosition = 0
                         putchar(vbCrLf)
                     End If
                 Else
@@ -258,7 +256,7 @@ done:
         If intCount > 0 Then encode85()
 
         ' "~>" goes on a new line when it would pass intWidth.
-        If intPossition + 2 > intWidth Then putchar(vbCrLf)
+        If intPosition + 2 > intWidth Then putchar(vbCrLf)
 
         putchar("~>")
 
@@ -281,7 +279,7 @@ done:
 
     Private Function LShift(ByVal pnValue As Double, ByVal pnShift As Double) As Double
 
-        LShift = CDbl(pnValue * (2 ^ pnShift))
+        LShift = pnValue * (2 ^ pnShift)
 
     End Function
 
