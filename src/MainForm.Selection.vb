@@ -347,19 +347,19 @@ out:
 
             ' Only the first dropped file is read, and only if its path contains "txt". Its lines
             ' are appended after checkEntries resolves them.
-            Dim FIles As String() = e.Data.GetData(DataFormats.FileDrop)
-            If -1 < FIles.Count Then
-                If FIles(0).Contains("txt") Then
-                    TextBox_ArticleNumber.Text = TextBox_ArticleNumber.Text & checkEntries(My.Computer.FileSystem.ReadAllText(FIles(0).ToString))
+            Dim Files As String() = e.Data.GetData(DataFormats.FileDrop)
+            If -1 < Files.Count Then
+                If Files(0).Contains("txt") Then
+                    TextBox_ArticleNumber.Text = TextBox_ArticleNumber.Text & checkEntries(My.Computer.FileSystem.ReadAllText(Files(0).ToString))
                 End If
             End If
 
         Else
-            Dim FIles As String() = Nothing
+            Dim Files As String() = Nothing
             If e.Data.GetDataPresent(DataFormats.FileDrop, False) = True Then
 
-                FIles = e.Data.GetData(DataFormats.FileDrop)
-                For Each FileCount In FIles
+                Files = e.Data.GetData(DataFormats.FileDrop)
+                For Each FileCount In Files
                 Next
 
             ElseIf e.Data.GetDataPresent("FileGroupDescriptor") Then
@@ -493,16 +493,16 @@ out:
     ''' according activation in the DataGridView
     ''' </summary>
     Private Sub applyArticleSelection()
-        Dim StringToFir As String = TextBox_ArticleNumber.Text
+        Dim StringToFilter As String = TextBox_ArticleNumber.Text
 
-        If StringToFir.Length > 0 Then
+        If StringToFilter.Length > 0 Then
 
             'First cleanup
-            StringToFir = StringToFir.Replace(vbNewLine, "")
-            StringToFir = StringToFir.Replace(" ", "")
+            StringToFilter = StringToFilter.Replace(vbNewLine, "")
+            StringToFilter = StringToFilter.Replace(" ", "")
             ' The text ends with ";", so the last element is empty. It is not numeric and becomes
             ' a ProductCode = '' term.
-            Dim StringList() As String = StringToFir.Split(";")
+            Dim StringList() As String = StringToFilter.Split(";")
             Dim QueryString As String = ""
 
             For Each QueryParameter In StringList

@@ -6,11 +6,11 @@ Imports System.Globalization
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private LocRM = New System.Resources.ResourceManager("EPlan_DATAImport.EPLan_DATAImport", _
+    Private LocRM As New System.Resources.ResourceManager("EPLAN_DATAImport.EPLAN_DATAImport", _
                   GetType(MainForm).Assembly)
 
     ' PBKDF2 (HMAC-SHA1, salt "EPLAN_DATAImport", 100000 rounds, 32 bytes) of the maintainer password.
-    Private PAssWord As String = "EF-09-0D-CB-83-34-BA-C8-43-B2-A1-FB-51-CA-4D-D7-6E-28-A0-0C-11-7F-0B-BE-64-15-B7-27-F8-BF-63-0F"
+    Private PasswordHash As String = "EF-09-0D-CB-83-34-BA-C8-43-B2-A1-FB-51-CA-4D-D7-6E-28-A0-0C-11-7F-0B-BE-64-15-B7-27-F8-BF-63-0F"
     Private TimeValue As Long = 0
     Private Language As String = "default"
     Private ChangedTime As Long = 0
@@ -52,7 +52,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         TextBox_ArticleNumber.Tag = ""
 
@@ -123,7 +123,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub MainForm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         ' KeyData must match exactly, so Ctrl+F12 with Shift or Alt also held is ignored.
         If e.KeyData = (Keys.Control + Keys.F12) Then
@@ -138,7 +138,7 @@ Partial Public Class MainForm
             If resultOk = DialogResult.OK Then
 
                 ' A wrong password hides the menu again; cancelling leaves it as it was.
-                If BitConverter.ToString(New Security.Cryptography.Rfc2898DeriveBytes(dlg.Password.Text, System.Text.Encoding.UTF8.GetBytes("EPLAN_DATAImport"), 100000).GetBytes(32)) = PAssWord Then
+                If BitConverter.ToString(New Security.Cryptography.Rfc2898DeriveBytes(dlg.Password.Text, System.Text.Encoding.UTF8.GetBytes("EPLAN_DATAImport"), 100000).GetBytes(32)) = PasswordHash Then
                     ImportDataToolStripMenuItem.Visible = True
                 Else
                     ImportDataToolStripMenuItem.Visible = False

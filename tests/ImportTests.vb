@@ -9,7 +9,7 @@ Public Class ImportTests
                    dialog.Password.Text = password
                    If result = DialogResult.OK Then dialog.OK_Button.PerformClick() Else dialog.Cancel_Button.PerformClick()
                End Sub)
-        Raise(f, "Form1_KeyDown", f, New KeyEventArgs(Keys.Control Or Keys.F12))
+        Raise(f, "MainForm_KeyDown", f, New KeyEventArgs(Keys.Control Or Keys.F12))
     End Sub
 
     <Fact>
