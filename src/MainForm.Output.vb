@@ -4,10 +4,6 @@ Imports System.IO.Compression
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-#Region "Import Properties"
-
-#End Region
-
     ''' <summary>
     ''' Returns True only when data holds exactly one "/" and the characters directly on both sides
     ''' of it are digits. For example, "84x80/48" gives True and "PR01/C" gives False. Both parts
@@ -43,14 +39,14 @@ Partial Public Class MainForm
     ''' with LineStart and LineStop both 1 give "a" and "c", each followed by CRLF.
     ''' </summary>
     Private Function RemoveLine(Content As String, LineStart As Integer, LineStop As Integer) As String
-        Dim Lines() As String = Content.Split(Chr(13))
+        Dim Lines() As String = Content.Split(vbCr)
         Dim temp As String = ""
         For i = 0 To Lines.Count - 1
             If i < LineStart Or i > LineStop Then
                 ' Splitting on CR leaves the LF at the start of each following line, so it is
                 ' removed here before CRLF is appended.
-                Lines(i) = Lines(i).Replace(Chr(10), "")
-                Lines(i) = Lines(i).Replace(Chr(13), "")
+                Lines(i) = Lines(i).Replace(vbLf, "")
+                Lines(i) = Lines(i).Replace(vbCr, "")
                 temp = temp + Lines(i) + vbCrLf
             End If
         Next
@@ -162,7 +158,7 @@ Partial Public Class MainForm
                 ' Values go into XML attributes without escaping, and only "&" in the info texts
                 ' is turned into "+". Catalogue fields must therefore hold no double quote, "<" or
                 ' "&". The en_US text fills the "??_??" default slot as well as its own slot.
-                xml_partsmanagement_notes = "??_??@" + Data(i).Item("Info_en_US").Replace("&", "+").ToString + ";de_DE@" + Data(i).Item("Info_de_DE").Replace("&", "+").ToString + ";en_US@" + Data(i).Item("Info_en_US").Replace("&", "+").ToString + ";"
+                xml_partsmanagement_notes = "??_??@" + Data(i).Item("Info_en_US").Replace("&", "+") + ";de_DE@" + Data(i).Item("Info_de_DE").Replace("&", "+") + ";en_US@" + Data(i).Item("Info_en_US").Replace("&", "+") + ";"
                 xml_partsmanagement_PictureFile = Data(i).Item("PictureFileName").ToString
                 ' Decimal commas from the catalogue become dots; for example, "8,85" becomes
                 ' "8.85".
@@ -253,7 +249,7 @@ Partial Public Class MainForm
 
                 'Inserting xml data to parts to write in generated XML
                 If xml_partsmanagement_typenr.Contains("F1150") Then
-                    Console.WriteLine(xml_partsmanagement_typenr.ToString)
+                    Console.WriteLine(xml_partsmanagement_typenr)
                 End If
                 ' Only "W" articles get the cable attributes: bending radius, cable type, cable
                 ' weight, copper number, outer diameter, wire count and cross section. All other
@@ -334,7 +330,7 @@ Partial Public Class MainForm
         'Manipulating the Macro for each different part in PR02 Series
 
         'Read Macro
-        Dim MacroContent_Lines As String() = MacroContent.Split(Chr(13))
+        Dim MacroContent_Lines As String() = MacroContent.Split(vbCr)
         MacroContent = ""
 
         ' Splitting on CR leaves each following line starting with its LF. Joining them with no
@@ -508,7 +504,7 @@ Partial Public Class MainForm
                 End If
 
                 'Insert into Database
-                If Not (Line = vbCrLf Or Line = Chr(13) Or Line = Chr(10) Or Line = "" Or Line = "Artikelnummer;Bezeichnung") Then
+                If Not (Line = vbCrLf Or Line = vbCr Or Line = vbLf Or Line = "" Or Line = "Artikelnummer;Bezeichnung") Then
                     ' Each line needs at least 31 ";"-separated fields. A field cannot itself
                     ' contain ";", since no quoting is handled.
                     Dim row As DataRow = DataBase.Tables.Item("Table_Article").NewRow

@@ -8,8 +8,6 @@ Imports Microsoft.VisualBasic
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     ''' <summary>
     ''' Button that triggers the creation process of the selected content. In case a selection of articles has been made, this button IS USED instead of CreateAll
     ''' The XML files will be generated in with respect to the settings (default is at ..\User\EPLAN\Data\Library_0150 and more details consider \Readme.txt)
@@ -350,7 +348,7 @@ out:
             Dim Files As String() = e.Data.GetData(DataFormats.FileDrop)
             If -1 < Files.Count Then
                 If Files(0).Contains("txt") Then
-                    TextBox_ArticleNumber.Text = TextBox_ArticleNumber.Text & checkEntries(My.Computer.FileSystem.ReadAllText(Files(0).ToString))
+                    TextBox_ArticleNumber.Text = TextBox_ArticleNumber.Text & checkEntries(My.Computer.FileSystem.ReadAllText(Files(0)))
                 End If
             End If
 
@@ -397,7 +395,7 @@ out:
 
         TextToTreat = TextToTreat.Replace(vbTab, "")
         TextToTreat = TextToTreat.Replace(vbNewLine, "")
-        TextToTreat = TextToTreat.Replace(Chr(10), "")
+        TextToTreat = TextToTreat.Replace(vbLf, "")
 
         Try
             ' The first of the prefixes "0150-", "0160-" and "0250-" that the text holds is parsed.
@@ -427,7 +425,6 @@ out:
         Catch ex As Exception
 
         End Try
-100:
         Return Result
     End Function
 
@@ -443,12 +440,12 @@ out:
         ' CR/LF and bare CR are both reduced to LF so one Split handles either line ending. Single
         ' and double quotes are removed because Line is pasted between quotes into the Select
         ' expression below.
-        Input = Input.Replace(vbNewLine, Chr(10))
+        Input = Input.Replace(vbNewLine, vbLf)
         Input = Input.Replace("'", "")
-        Input = Input.Replace(ChrW(34), "")
+        Input = Input.Replace(ControlChars.Quote, "")
         Input = Input.Replace(vbTab, "")
-        Input = Input.Replace(Chr(13), "")
-        Dim DataLines As String() = Input.Split(Chr(10))
+        Input = Input.Replace(vbCr, "")
+        Dim DataLines As String() = Input.Split(vbLf)
 
         For Each Line In DataLines
             If Line.IndexOf("0150-") <> 0 And Line.Contains("0150-") Then

@@ -63,7 +63,7 @@ Partial Public Class MainForm
 
         ' For "default", this is the OS culture, so any German system gets the German help. The file
         ' goes to the user's temp folder, which is writable where the program's folder may not be.
-        If Thread.CurrentThread.CurrentCulture.TwoLetterISOLanguageName.ToString = "de" Then
+        If Thread.CurrentThread.CurrentCulture.TwoLetterISOLanguageName = "de" Then
             'Help_de.chm
             Dim helpFile As FileStream = File.Create(Path.GetTempPath() + "Help_de.chm")
             helpFile.Write(My.Resources.Help_de, 0, My.Resources.Help_de.Length)

@@ -2,8 +2,6 @@
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    '--- Global Macro Variables
-
     ''' <summary>
     ''' Container the Windows Forms designer uses for components that are not controls; it stays
     ''' Nothing until something assigns it.
