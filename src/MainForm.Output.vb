@@ -102,10 +102,10 @@ Partial Public Class MainForm
 
         'Build the Query string: e.g. Multiple articles are selected --> "ArticleNumber = '0150-1241' or ArticleNumber = '0150-1194'"  
         Dim Query As String = ""
-        For Each Article_Bracket As String In Articles_Group
+        For Each Article As String In Articles_Group
             ' Single quotes are doubled so an article number cannot end the DataTable.Select
             ' string literal early.
-            Query = Query + "ArticleNumber = '" + Article_Bracket.Replace("'", "''") + "' or "
+            Query = Query + "ArticleNumber = '" + Article.Replace("'", "''") + "' or "
         Next
         Query = Query.Substring(0, Query.Length - 4)  'Remove last 4 characters " or " 
 
@@ -172,12 +172,8 @@ Partial Public Class MainForm
                 Dim xml_partsmanagement_CABLEWEIGHT As String = Data(i).Item("CableWeightPerMeter").ToString.Replace(",", ".")
                 Dim xml_partsmanagement_COPPERNUMBER As String = Data(i).Item("Copperfactor").ToString.Replace(",", ".")
                 Dim xml_partsmanagement_OUTERDIAMETER As String = Data(i).Item("OuterDiameter").ToString.Replace(",", ".")
-                ' These two variable names are swapped against their columns: WIRECROSSSECTION
-                ' holds WireCount and WIRECOUNT holds WireCrossSection. The cable attributes below
-                ' swap them back, so P_ARTICLE_CABLEWIRECOUNT receives WireCount. Change both
-                ' places together or the values end up in the wrong attributes.
-                Dim xml_partsmanagement_WIRECROSSSECTION As String = Data(i).Item("WireCount").ToString.Replace(",", ".")
-                Dim xml_partsmanagement_WIRECOUNT As String = Data(i).Item("WireCrossSection").ToString.Replace(",", ".")
+                Dim xml_partsmanagement_WIRECOUNT As String = Data(i).Item("WireCount").ToString.Replace(",", ".")
+                Dim xml_partsmanagement_WIRECROSSSECTION As String = Data(i).Item("WireCrossSection").ToString.Replace(",", ".")
                 xml_partsmanagement_UL_Filenumber = Data(i).Item("UL_Filenumber").ToString
                 xml_partsmanagement_PowerDissipation = Data(i).Item("PowerDissipation").ToString
                 xml_partsmanagement_height = Data(i).Item("Height").ToString
@@ -280,7 +276,7 @@ Partial Public Class MainForm
                                "P_ARTICLE_CABLEWEIGHT=""" + xml_partsmanagement_CABLEWEIGHT + """ P_ARTICLE_COPPERNUMBER=""" + xml_partsmanagement_COPPERNUMBER + """ " +
                                "P_ARTICLE_DOORDEPTH=""0"" P_ARTICLE_DOORHEIGHT=""0"" P_ARTICLE_DOORMOUNTINGSPACE=""0"" P_ARTICLE_DOORWIDTH=""0"" P_ARTICLE_FLOW="""" P_ARTICLE_INTRINSICSAFETY=""0"" P_ARTICLE_OUTERDIAMETER=""" + xml_partsmanagement_OUTERDIAMETER + """ P_ARTICLE_PANELDEPTH=""0"" P_ARTICLE_PANELHEIGHT=""0"" P_ARTICLE_PANELMOUNTINGSPACE=""0"" " +
                                "P_ARTICLE_PANELWIDTH=""0"" P_ARTICLE_PLCISBUSCOUPLER=""0"" P_ARTICLE_PLCISBUSDISTRIBUTOR=""0"" P_ARTICLE_PLCISCPU=""0"" P_ARTICLE_PLCISPOWERSUPPLY=""0"" P_ARTICLE_PRESSURE=""0"" P_ARTICLE_SHORTCIRCUITRESISTANT=""0"" P_ARTICLE_SYMBOLFILE=""SPECIAL"" P_ARTICLE_SYMBOLNUMBER=""4"" " +
-                               "P_ARTICLE_VOLTAGE=""" + xml_partsmanagement_Voltage + """ P_ARTICLE_CABLEWIRECOUNT=""" + xml_partsmanagement_WIRECROSSSECTION + """ P_ARTICLE_CABLEWIRECROSSSECTION=""" + xml_partsmanagement_WIRECOUNT + """ P_ARTICLE_WIRECROSSSECTION_UNIT=""0""/>
+                               "P_ARTICLE_VOLTAGE=""" + xml_partsmanagement_Voltage + """ P_ARTICLE_CABLEWIRECOUNT=""" + xml_partsmanagement_WIRECOUNT + """ P_ARTICLE_CABLEWIRECROSSSECTION=""" + xml_partsmanagement_WIRECROSSSECTION + """ P_ARTICLE_WIRECROSSSECTION_UNIT=""0""/>
                            </part>"
                 Else
                     'Others
@@ -388,8 +384,8 @@ Partial Public Class MainForm
             Dim Query As String = ""
             ' This query uses the same rules as CreateArticleDataXML, including quote doubling and
             ' the trailing " or " removal; keep both in sync.
-            For Each Article_Bracket As String In Articles_Group
-                Query = Query + "ArticleNumber = '" + Article_Bracket.Replace("'", "''") + "' or "
+            For Each Article As String In Articles_Group
+                Query = Query + "ArticleNumber = '" + Article.Replace("'", "''") + "' or "
             Next
             Query = Query.Substring(0, Query.Length - 4)  'Remove last 4 characters " or " 
 

@@ -468,13 +468,13 @@ out:
             ' an article number and a product code are both accepted.
             Dim sel As String = "ArticleNumber like '" & Line & "' or ProductCode like '" & Line & "'"
             Try
-                Dim RowX As DataRow() = DataBase.Tables("Table_Article").Select(sel)
+                Dim MatchingRows As DataRow() = DataBase.Tables("Table_Article").Select(sel)
                 ' Zero or several matching rows drop the line. Errors in the filter expression are
                 ' swallowed, which drops the line as well.
-                If RowX.Count = 1 Then ' ArticleNumber found
+                If MatchingRows.Count = 1 Then ' ArticleNumber found
                     ' Each accepted entry is written as the second column's value followed by ";"
                     ' and a line break. applyArticleSelection splits on that ";".
-                    Result = Result & RowX(0).Item(1).ToString & ";" & vbNewLine 'ArticleNumber
+                    Result = Result & MatchingRows(0).Item(1).ToString & ";" & vbNewLine 'ArticleNumber
                 End If
             Catch ex As Exception
 
